@@ -4,7 +4,7 @@ Imports Xunit
 ' One class, so the tests share no window at the same time: they run one after another.
 Public Class FormTests
 
-    ' Closes the next message box that opens and keeps its caption and text.
+    ' Closes the next message box that opens and keeps its caption.
     Private Shared Sub FecharMensagem(mensagem As List(Of String))
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
