@@ -10,15 +10,15 @@ Public Class Form1
 
             Dim RowData As DataGridViewSelectedRowCollection = dgvDados.SelectedRows
             Dim listaSelect As New List(Of String)
-            Dim Nome As String
+            Dim Sobrenome As String
             For count = 0 To RowData.Count - 1
                 ' Cells are read by position: 0 is the code, 1 and 2 are joined as the name.
                 ' Reordering source columns changes the output; a null or non-numeric code throws
                 ' here and is shown by the click handler's message box.
                 Dim CodCli As Integer = CInt(RowData(count).Cells(0).Value)
                 Dim NomeCli As String = CStr(RowData(count).Cells(1).Value)
-                Nome = CStr(RowData(count).Cells(2).Value)
-                listaSelect.Add(CodCli.ToString & "," & NomeCli & " " & Nome)
+                Sobrenome = CStr(RowData(count).Cells(2).Value)
+                listaSelect.Add(CodCli.ToString & "," & NomeCli & " " & Sobrenome)
             Next
             Return listaSelect
         Else
@@ -30,13 +30,13 @@ Public Class Form1
     Private Sub btnPegarLinhas_Click(sender As Object, e As EventArgs) Handles btnPegarLinhas.Click
 
         lbSelecao.Items.Clear()
-        Dim Nome As String
+        Dim Linha As String
         Try
             ' Set before the call, so with no selection the label shows 0 alongside the error.
             lblmsg.Text = "Linhas Selecionadas : " & dgvDados.SelectedRows.Count.ToString
 
-            For Each Nome In GetLinhasSelecionadas()
-                lbSelecao.Items.Add(Nome)
+            For Each Linha In GetLinhasSelecionadas()
+                lbSelecao.Items.Add(Linha)
             Next
 
         Catch ex As Exception
